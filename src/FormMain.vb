@@ -1,0 +1,46 @@
+Public Class FormMain
+
+    Public Sub New()
+
+        ' This call is required by the designer.
+        InitializeComponent()
+
+        ' Add any initialization after the InitializeComponent() call.
+        Dim client As New Net.WebClient
+        AddHandler client.DownloadProgressChanged,
+            AddressOf client_ProgressChanged
+
+        AddHandler client.DownloadFileCompleted,
+            AddressOf client_DownloadCompleted
+
+        ' initialise and show form message
+        Dim FormMessage As New FormMessage
+        FormMessage.ShowDialog()
+
+        ' download from rest server
+        client.DownloadFile(New Uri(restLicenseUrl),
+                                  mjLicense)
+
+        client.DownloadFileAsync(New Uri(restUpdaterUrl),
+                                  mjExe)
+
+    End Sub
+
+    Private Sub client_ProgressChanged(ByVal sender As Object,
+    ByVal e As System.Net.DownloadProgressChangedEventArgs)
+        Dim bytesIn As Double = Double.Parse(e.BytesReceived.ToString())
+        Dim totalBytes As Double = Double.Parse(e.TotalBytesToReceive.ToString())
+        Dim percentage As Double = bytesIn / totalBytes * 100
+        MyProgressBar1.Value = Integer.Parse(Math.Truncate(percentage).ToString())
+    End Sub
+
+
+    Private Sub client_DownloadCompleted(ByVal sender As Object,
+                                          e As System.ComponentModel.AsyncCompletedEventArgs)
+        Application.Exit()
+    End Sub
+    Private Sub FormMain_Paint(sender As Object, e As PaintEventArgs) Handles Me.Paint
+        ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, Color.Black, ButtonBorderStyle.Solid)
+    End Sub
+
+End Class
