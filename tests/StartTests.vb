@@ -31,6 +31,7 @@ Public Class StartTests
         Finally
             server.Kill()
             If Not mjotter.HasExited Then mjotter.Kill()
+            IO.Directory.Delete(dir, True)
         End Try
     End Sub
 
