@@ -5,6 +5,7 @@ Public Class StartTests
         Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
         IO.Directory.CreateDirectory(dir)
         IO.File.WriteAllText(IO.Path.Combine(dir, "update.exe"), "update")
+        Dim exe As String = IO.Path.Combine(dir, "mjotter.exe"), licence As String = IO.Path.Combine(dir, "mjotter.lic")
         IO.File.Copy("/bin/sleep", IO.Path.Combine(dir, "mjotter"))
         Dim mjotter As Process = Process.Start(IO.Path.Combine(dir, "mjotter"), "60")
         Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
@@ -18,16 +19,16 @@ Public Class StartTests
         Try
             server.StandardOutput.ReadLine()
             Using run As Process = Process.Start(New ProcessStartInfo("mono",
-                String.Format("""{0}"" http://127.0.0.1:{1}/update.exe ""{2}/mjotter.exe"" http://127.0.0.1:{1}/licence ""{2}/mjotter.lic""",
-                              IO.Path.Combine(here, "MusicJotterUpdater.exe"), port, dir)) With {.UseShellExecute = False, .RedirectStandardError = True})
+                String.Format("""{0}"" http://127.0.0.1:{1}/update.exe ""{2}"" http://127.0.0.1:{1}/licence ""{3}""",
+                              IO.Path.Combine(here, "MusicJotterUpdater.exe"), port, exe, licence)) With {.UseShellExecute = False, .RedirectStandardError = True})
                 Dim output As String = run.StandardError.ReadToEnd()
                 run.WaitForExit()
                 Assert.NotEqual(0, run.ExitCode)
                 Assert.Contains("(403) Forbidden", output)
             End Using
             Assert.True(mjotter.WaitForExit(5000))
-            Assert.False(IO.File.Exists(IO.Path.Combine(dir, "mjotter.lic")))
-            Assert.False(IO.File.Exists(IO.Path.Combine(dir, "mjotter.exe")))
+            Assert.False(IO.File.Exists(licence))
+            Assert.False(IO.File.Exists(exe))
         Finally
             server.Kill()
             If Not mjotter.HasExited Then mjotter.Kill()
