@@ -31,16 +31,20 @@ Public Class FormMain
         Dim bytesIn As Double = Double.Parse(e.BytesReceived.ToString())
         Dim totalBytes As Double = Double.Parse(e.TotalBytesToReceive.ToString())
         Dim percentage As Double = bytesIn / totalBytes * 100
-        MyProgressBar1.Value = Integer.Parse(Math.Truncate(percentage).ToString())
+        If totalBytes > 0 Then MyProgressBar1.Value = Integer.Parse(Math.Truncate(percentage).ToString())
     End Sub
 
 
     Private Sub client_DownloadCompleted(ByVal sender As Object,
                                           e As System.ComponentModel.AsyncCompletedEventArgs)
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, Text)
+            Environment.ExitCode = 1
+        End If
         Application.Exit()
     End Sub
     Private Sub FormMain_Paint(sender As Object, e As PaintEventArgs) Handles Me.Paint
-        ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, Color.Black, ButtonBorderStyle.Solid)
+        ControlPaint.DrawBorder(e.Graphics, ClientRectangle, Color.Black, ButtonBorderStyle.Solid)
     End Sub
 
 End Class

@@ -35,7 +35,7 @@ Public Class FormMessage
 
     Private Sub FormMessage_Paint(sender As Object, e As PaintEventArgs) _
         Handles Me.Paint
-        ControlPaint.DrawBorder(e.Graphics, e.ClipRectangle, _
+        ControlPaint.DrawBorder(e.Graphics, ClientRectangle, _
                   Color.Black, ButtonBorderStyle.Solid)
     End Sub
 End Class

@@ -4,7 +4,7 @@ Public Class MyProgressBar : Inherits ProgressBar
         SetStyle(ControlStyles.OptimizedDoubleBuffer, True)
     End Sub
     Protected Overrides Sub OnPaint(e As PaintEventArgs)
-        Dim rect As Rectangle = e.ClipRectangle
+        Dim rect As Rectangle = ClientRectangle
         Dim g As Graphics = e.Graphics
         Dim diff As Integer = Maximum - Minimum
         Dim percent As Double = CDbl(Value - Minimum) / diff
