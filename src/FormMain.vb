@@ -28,10 +28,10 @@ Public Class FormMain
 
     Private Sub client_ProgressChanged(ByVal sender As Object,
     ByVal e As System.Net.DownloadProgressChangedEventArgs)
-        Dim bytesIn As Double = Double.Parse(e.BytesReceived.ToString())
-        Dim totalBytes As Double = Double.Parse(e.TotalBytesToReceive.ToString())
+        Dim bytesIn As Double = e.BytesReceived
+        Dim totalBytes As Double = e.TotalBytesToReceive
         Dim percentage As Double = bytesIn / totalBytes * 100
-        If totalBytes > 0 Then MyProgressBar1.Value = Integer.Parse(Math.Truncate(percentage).ToString())
+        If totalBytes > 0 Then MyProgressBar1.Value = CInt(Math.Truncate(percentage))
     End Sub
 
 
