@@ -7,7 +7,7 @@ Public Class MyProgressBar : Inherits ProgressBar
         Dim rect As Rectangle = ClientRectangle
         Dim g As Graphics = e.Graphics
         Dim diff As Integer = Maximum - Minimum
-        Dim percent As Double = CDbl(Value - Minimum) / diff
+        Dim percent As Double = (Value - Minimum) / diff
         Dim barWidth As Double = percent * rect.Width
         Dim percentText As String = String.Format("{0:0%}", percent)
         Dim sz As SizeF = g.MeasureString(percentText, Parent.Font)
